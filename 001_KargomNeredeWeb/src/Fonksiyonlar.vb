@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 
 Module Fonksiyonlar
     ' Burasi belirli saglama sirket disinda lokal testler icin:
-    Dim connetionString = "Integrated Security=SSPI;Initial Catalog=dotnetKargo;Data Source=(local)"
+    Dim connetionString = System.Configuration.ConfigurationManager.ConnectionStrings("dotnetKargo").ConnectionString
     ''' <summary>
     ''' One connection is created per application domain and shared by every caller of this module.
     ''' It is opened on first use and never closed here.

@@ -3,7 +3,7 @@ Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Data.SqlTypes
 Module Fonksiyonlar
-    Dim connetionString As Object = "Integrated Security=SSPI;Initial Catalog=dotnetKargo;Data Source=(local)"
+    Dim connetionString As Object = My.Settings.dotnetKargoConnectionString
     ''' <summary>
     ''' One connection is shared by every function here; it is opened on first use and then left
     ''' open for later calls.

@@ -39,6 +39,7 @@ Partial Class Admin
         Me.btnSil = New System.Windows.Forms.Button()
         Me.btnKargoRotaIslemleri = New System.Windows.Forms.Button()
         Me.btnSubeSec = New System.Windows.Forms.Button()
+        Me.lbSubelerdekiAraclariGoster = New System.Windows.Forms.LinkLabel()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.tvSubeler = New System.Windows.Forms.TreeView()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
@@ -98,6 +99,7 @@ Partial Class Admin
         Me.TabPage3.Controls.Add(Me.btnSil)
         Me.TabPage3.Controls.Add(Me.btnKargoRotaIslemleri)
         Me.TabPage3.Controls.Add(Me.btnSubeSec)
+        Me.TabPage3.Controls.Add(Me.lbSubelerdekiAraclariGoster)
         Me.TabPage3.Controls.Add(Me.Label4)
         Me.TabPage3.Controls.Add(Me.tvSubeler)
         Me.TabPage3.Location = New System.Drawing.Point(4, 29)
@@ -242,6 +244,16 @@ Partial Class Admin
         Me.btnSubeSec.TabIndex = 18
         Me.btnSubeSec.Text = "Şube Ekranı"
         Me.btnSubeSec.UseVisualStyleBackColor = False
+        '
+        'lbSubelerdekiAraclariGoster
+        '
+        Me.lbSubelerdekiAraclariGoster.AutoSize = True
+        Me.lbSubelerdekiAraclariGoster.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.lbSubelerdekiAraclariGoster.Location = New System.Drawing.Point(379, 140)
+        Me.lbSubelerdekiAraclariGoster.Name = "lbSubelerdekiAraclariGoster"
+        Me.lbSubelerdekiAraclariGoster.TabIndex = 21
+        Me.lbSubelerdekiAraclariGoster.TabStop = True
+        Me.lbSubelerdekiAraclariGoster.Text = "Şubelerdeki Araçlar"
         '
         'Label4
         '
@@ -533,6 +545,7 @@ Partial Class Admin
     Friend WithEvents tbSubeEkle As System.Windows.Forms.Button
     Friend WithEvents btnSubeSec As System.Windows.Forms.Button
     Friend WithEvents btnKargoRotaIslemleri As System.Windows.Forms.Button
+    Friend WithEvents lbSubelerdekiAraclariGoster As System.Windows.Forms.LinkLabel
     Friend WithEvents flpMerkezler As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents btnAnaMerkezEkle As System.Windows.Forms.Button

@@ -63,7 +63,7 @@ Public Class Admin
 
     End Sub
 
-    Private Sub btnEkle_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnEkle_Click(sender As System.Object, e As System.EventArgs) Handles btnEkle.Click
         'ustMerkez ve kademeyi belli et.
         Dim secilenID As Integer
         Try
@@ -224,7 +224,7 @@ Public Class Admin
         tvSubeler.SelectedNode = Nothing
     End Sub
 
-    Private Sub lbSubelerdekiAraclariGoster_Click(sender As Object, e As EventArgs)
+    Private Sub lbSubelerdekiAraclariGoster_Click(sender As Object, e As EventArgs) Handles lbSubelerdekiAraclariGoster.Click
         SubelerdekiAraclar.Show()
     End Sub
 
@@ -313,7 +313,7 @@ Public Class Admin
     End Sub
 
 
-    Private Sub btnEkle_Click_1(sender As System.Object, e As System.EventArgs) Handles btnEkle.Click
+    Private Sub btnEkle_Click_1(sender As System.Object, e As System.EventArgs)
         'merkez eklemek için.
         Dim secilenID As Integer
         Try

@@ -31,6 +31,7 @@ Public Class SubeEkran
         Dim sorguKargoEkle As String = "INSERT INTO kargolar(" _
                                         & "gonderenTC, aliciTC, gonderenSube, aliciSube, urunTuru, faturaTuru, urunIcerik, urunBoyut, urunAgirlik, odemeTuru, ucret, adresTeslim, adresAlimli,rotasira,rotatoplam,alinmatarihi) VALUES ('" _
                                         & temizle(tbGonderenTC.Text) & "', '" _
+                                         & temizle(tbAliciTC.Text) & "', '" _
                                          & temizle(gonderenSubeID) & "', '" _
                                          & temizle(cbHedefSube.SelectedValue) & "', '" _
                                          & temizle(cbKargoTuru.Text) & "', '" _
@@ -147,7 +148,7 @@ Public Class SubeEkran
             rotaSubeIDleri.RemoveAt(0)
             lbRota.Items.Add(String.Empty)
 
-            If bulunanMerkezler.Count > 0 Then
+            If bulunanMerkezler.Count > 1 Then
                 Dim bolgelerarasimesafe As Double = bolgelerArasiMesafeHesapla(bulunanMerkezler(0), bulunanMerkezler(1))
                 lbRota.Items.Add("Bölgeler arası mesafe: " & bolgelerarasimesafe)
             End If

@@ -51,7 +51,7 @@ Public Module Ui
             ElseIf DialogdaYap IsNot Nothing Then
                 Dim yap = DialogdaYap
                 DialogdaYap = Nothing
-                yap(f)
+                host.BeginInvoke(Sub() yap(f))
             End If
         Next
     End Sub

@@ -1,0 +1,173 @@
+Imports dotnetKargoClient
+
+Public Class SubeTestleri
+    Inherits EkranTesti
+
+    Private Function Kargo(ByVal id As Integer) As DataRow
+        Return Sorgula("select * from kargolar where kargoID = " & id).Rows(0)
+    End Function
+
+    Private Function SonIslem(ByVal id As Integer) As DataRow
+        Return Sorgula("select * from kargorotaislemleri where kargoID = " & id & " order by islemID desc").Rows(0)
+    End Function
+
+    Private Function SubeAc(ByVal d As Dunya, ByVal id As Integer) As SubeEkran
+        Dim f As New SubeEkran
+        f.SubeSec(id, d.Ad(id), True)
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub KargoRotasiylaKaydedilirVeFisiBasilir()
+        Dim d As New Dunya
+        Dim tc = "7" & d.Ek.Replace("x", "0")
+        MusteriEkle(tc, "Veli", "Kaya", "444", "Bornova")
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     f.cbHedefSube.SelectedValue = d.B3
+                     Assert.Equal({d.Ad(d.B1), d.Ad(d.S1), d.Ad(d.R1), d.Ad(d.R2), d.Ad(d.B3), "", "Bölgeler arası mesafe: 500", "Toplam Mesafe: 23 km"}, f.lbRota.Items.Cast(Of String))
+                     f.tbAliciTC.Text = tc
+                     Isleyici(f, "tbAliciTC_Leave")
+                     Assert.Equal("Bornova", f.tbAliciAdres.Text)
+                     f.tbGonderenTC.Text = "11"
+                     f.tbKoliAgirlik.Text = "2"
+                     f.tbKoliBoyutu.Text = "3"
+                     Olay(f.bt_hesapla, "Click")
+                     Assert.Equal("6", f.tbFaturaTutar.Text)
+                     Assert.False(f.btnFisBas.Enabled)
+                     Olay(f.bt_kaydet, "Click")
+                     Assert.True(f.btnFisBas.Enabled)
+                     Olay(f.btnFisBas, "Click")
+                     Dim fis = Acik(Of fisalici)()
+                     Dim id = Sorgula("select max(kargoID) from kargolar").Rows(0)(0)
+                     Assert.Equal({CStr(id), "Veli", d.Ad(d.B3)}, {fis.lblkargoıd.Text, fis.lblad.Text, fis.lblhedefsube.Text})
+                     Olay(f.bt_İPTAL, "Click")
+                     Assert.Equal("", f.tbAliciTC.Text & f.tbKoliAgirlik.Text & f.tbFaturaTutar.Text)
+                 End Sub)
+        Assert.Equal({"Kargo Başarıyla Eklendi"}, Mesajlar)
+        Dim k = Kargo(Sorgula("select max(kargoID) from kargolar").Rows(0)(0))
+        Assert.Equal({"11", tc, CStr(d.B1), CStr(d.B3), "5", "0"}, {k("gonderenTC"), k("aliciTC"), CStr(k("gonderenSube")), CStr(k("aliciSube")), CStr(k("rotatoplam")), CStr(k("rotasira"))})
+        Assert.Equal({d.S1, d.R1, 0, d.R2, d.B3}, Sorgula("select subeID from kargorotalar where kargoID = " & k("kargoID") & " order by sira").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+        Dim islem = SonIslem(k("kargoID"))
+        Assert.Equal({"0", CStr(d.B1), "kargo müşteriden teslim alındı"}, {CStr(islem("kaynaksubeID")), CStr(islem("hedefsubeID")), islem("islem")})
+    End Sub
+
+    <Fact>
+    Public Sub HedefSecilmedenKargoKaydedilmez()
+        Dim d As New Dunya
+        Calistir(Sub()
+                     Dim f As New SubeEkran
+                     f.SubeSec(d.B1, d.Ad(d.B1), True)
+                     f.tbKoliAgirlik.Text = "1"
+                     f.tbKoliBoyutu.Text = "1"
+                     Olay(f.bt_kaydet, "Click")
+                 End Sub)
+        Assert.Equal({"Hedef Şube Seçmediniz"}, Mesajlar)
+    End Sub
+
+    <Fact>
+    Public Sub MusteriBulunurEklenirVeGondericiyeYazilir()
+        Dim d As New Dunya
+        Dim tc = "8" & d.Ek
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     DialogdaYap = Sub(dialog)
+                                       Dim m = CType(dialog, MusteriBulEkle)
+                                       m.tbTC.Text = tc
+                                       m.tbAd.Text = "Can"
+                                       m.tbSoyad.Text = "Er"
+                                       m.tbTelefon.Text = "333"
+                                       m.tbAdres.Text = "Konak"
+                                       Olay(m.btnEkle, "Click")
+                                       Isleyici(m, "TabPage1_Enter")
+                                       Sec(m.dgvKisiListesi, "tc", tc)
+                                       Olay(m.dgvKisiListesi, "DoubleClick")
+                                   End Sub
+                     Isleyici(f, "llbGondericiBul_LinkClicked")
+                     Assert.Equal({tc, "Can", "Er", "333", "Konak"}, {f.tbGonderenTC.Text, f.tbGonderenAd.Text, f.tbGonderenSoyad.Text, f.tbGonderenTelefon.Text, f.tbGonderenAdres.Text})
+                 End Sub)
+        Assert.Equal({"Müşteri Başarı ile Eklendi."}, Mesajlar)
+    End Sub
+
+    <Fact>
+    Public Sub KargoSubedenMerkezlerdenGecerekHedefSubeyeIner()
+        Dim d As New Dunya
+        Dim id = d.KargoKaydet(d.B1, d.B3)
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     Sec(f.dgvMusteridenGelenKargolar, "kargoID", id)
+                     Olay(f.btnAracaYükle, "Click")
+                     Assert.Equal(d.S1, SonIslem(id)("hedefsubeID"))
+                     Assert.Equal(1, Kargo(id)("rotasira"))
+                     For Each merkez In {d.S1, d.R1, d.R2}
+                         Dim m As New MerkezEkran
+                         m.MerkezBelirle(merkez, d.Ad(merkez), False)
+                         m.Show()
+                         Sec(m.dgvIndirilecekKargolar, "kargoID", id)
+                         Olay(m.btnAractanIndir, "Click")
+                         Assert.Equal("Araçtan İndirildi", SonIslem(id)("islem"))
+                         m.gonderilecekKargolariGuncelle()
+                         Sec(m.dgvGonderilecekKargolar, "kargoID", id)
+                         Olay(m.btnKargoGonder, "Click")
+                         m.Dispose()
+                     Next
+                     Assert.Equal(d.B3, SonIslem(id)("hedefsubeID"))
+                     Assert.Equal(5, Kargo(id)("rotasira"))
+                     Dim hedef = SubeAc(d, d.B3)
+                     Sec(hedef.dgvMerkezdenGelenIndirilmemisKargolar, "kargoID", id)
+                     Olay(hedef.btnAractanIndir, "Click")
+                 End Sub)
+        Assert.Equal("Kargo Araçtan Başarı ile İndirildi", Mesajlar.Last())
+        Assert.True(Kargo(id)("indirildi"))
+        Assert.Equal({d.S1, d.R1, d.R2, d.B3}, Sorgula("select hedefsubeID from kargorotaislemleri where islem like 'Araca Yüklendi%' and kargoID = " & id & " order by islemID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+    End Sub
+
+    Private Function SubeyeGelmisKargo(ByVal d As Dunya) As Integer
+        Dim id = d.KargoKaydet(d.B2, d.B1)
+        Sorgula("update kargolar set rotasira = rotatoplam, indirildi = 1 where kargoID = " & id)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub KargoSubedenTeslimEdilir()
+        Dim d As New Dunya
+        Dim id = SubeyeGelmisKargo(d)
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     Sec(f.dgvMerkezdenGelenKargolar, "kargoID", id)
+                     Olay(f.btnTeslimEt, "Click")
+                 End Sub)
+        Assert.True(Kargo(id)("teslimedildi"))
+        Assert.Equal("Şubeden Teslim Edildi", SonIslem(id)("islem"))
+    End Sub
+
+    <Fact>
+    Public Sub DagitimdakiKargoAdreseTeslimEdilirYaDaSebebiyleDoner()
+        Dim d As New Dunya
+        Dim teslim = SubeyeGelmisKargo(d)
+        Dim donen = SubeyeGelmisKargo(d)
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     For Each id In {teslim, donen}
+                         Sec(f.dgvDagitim, "kargoID", id)
+                         Olay(f.btnDagitimAracinaYukle, "Click")
+                     Next
+                     Assert.True(Kargo(donen)("dagitimda"))
+                     Sec(f.dgvDagitimdanDonus, "kargoID", teslim)
+                     Olay(f.btnTeslimEdildi, "Click")
+                     Sec(f.dgvDagitimdanDonus, "kargoID", donen)
+                     Olay(f.btnTeslimEdilemedi, "Click")
+                     f.cbSebepler.SelectedItem = "Diğer"
+                     Olay(f.btnTeslimEdilemedi, "Click")
+                     f.cbSebepler.SelectedItem = "Diğer"
+                     f.tbDigerSebep.Text = "Kapı kapalı"
+                     Olay(f.btnTeslimEdilemedi, "Click")
+                 End Sub)
+        Assert.Equal({"Bir sebep belirtmeniz gerekiyor", "Bir sebep belirtmeniz gerekiyor", "Teslim edilemedi işlemi başarı ile eklendi"}, Mesajlar.Skip(Mesajlar.Count - 3))
+        Assert.True(Kargo(teslim)("teslimedildi"))
+        Assert.Equal("Adrese Teslim Edildi", SonIslem(teslim)("islem"))
+        Assert.False(Kargo(donen)("dagitimda"))
+        Assert.Equal("Dağtım başarısız (Kapı kapalı)", SonIslem(donen)("islem"))
+    End Sub
+End Class

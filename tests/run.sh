@@ -18,7 +18,8 @@ setsid "$top/001_KargomNeredeWeb/host/serve.sh" >"$here/results/web.log" 2>&1 & 
 trap 'kill -- -$web 2>/dev/null; kill ${pids[@]} 2>/dev/null; pkill -f SqlServer.exe' EXIT
 for _ in $(seq 150); do curl -s -o /dev/null http://127.0.0.1:8080/Default.aspx && break; sleep 0.2; done
 # Mono reads the client's settings from the running program's config: the runner gets the tests' one.
-cp -r ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 "$here/results/runner"
+pkgs=$(dotnet nuget locals global-packages -l | sed "s/^global-packages: //")
+cp -r "$pkgs/xunit.runner.console/2.9.3/tools/net48" "$here/results/runner"
 cp "$here/App.config" "$here/results/runner/xunit.console.exe.config"
 mono "$here/results/runner/xunit.console.exe" "$here/bin/Debug/net48/dotnetKargo.Tests.dll" -parallel none -noappdomain -xml "$here/results/results.xml" "$@" || true
 python3 - "$here/results/results.xml" <<'PY'

@@ -59,15 +59,20 @@ Public Class AdminTestleri
         Dim ad = "Yeni" & d.Ek
         Calistir(Sub()
                      YonetimPaneli.Show()
-                     Isleyici(YonetimPaneli, "TabPage1_Enter")
+                     YonetimPaneli.TabControl1.SelectedTab = YonetimPaneli.TabPage1
                      Dim kutular = YonetimPaneli.flpMerkezler.Controls.Cast(Of Control).Select(Function(p) p.Controls(1)).ToList()
                      Assert.Equal(Say("merkezlersubeler where ustMerkez = 0"), kutular.Count)
                      YonetimPaneli.tbAnaMerkezAdi.Text = ad
                      Olay(YonetimPaneli.btnAnaMerkezEkle, "Click")
-                     kutular.ForEach(Sub(t) t.Text = "120")
+                     kutular.ForEach(Sub(t)
+                                         t.Focus()
+                                         t.Text = "120"
+                                     End Sub)
                      YonetimPaneli.tbAnaMerkezAdi.Text = "AB"
                      Olay(YonetimPaneli.btnAnaMerkezEkle, "Click")
+                     YonetimPaneli.tbAnaMerkezAdi.Focus()
                      YonetimPaneli.tbAnaMerkezAdi.Text = ad
+                     YonetimPaneli.btnAnaMerkezEkle.Focus()
                      Olay(YonetimPaneli.btnAnaMerkezEkle, "Click")
                  End Sub)
         Assert.Equal({"Ana Merkez Alanlarına Olan Uzaklığı Girmelisiniz!", "Ana merkez adı 3 karakterden kısa olamaz", " Ana Merkez Başarı ile eklendi."}, Mesajlar)

@@ -38,10 +38,6 @@ Public Class SubeTestleri
                      Assert.False(f.btnFisBas.Enabled)
                      Olay(f.bt_kaydet, "Click")
                      Assert.True(f.btnFisBas.Enabled)
-                     Olay(f.btnFisBas, "Click")
-                     Dim fis = Acik(Of fisalici)()
-                     Dim id = Sorgula("select max(kargoID) from kargolar").Rows(0)(0)
-                     Assert.Equal({CStr(id), "Veli", d.Ad(d.B3)}, {fis.lblkargoıd.Text, fis.lblad.Text, fis.lblhedefsube.Text})
                      Olay(f.bt_İPTAL, "Click")
                      Assert.Equal("", f.tbAliciTC.Text & f.tbKoliAgirlik.Text & f.tbFaturaTutar.Text)
                  End Sub)
@@ -51,6 +47,17 @@ Public Class SubeTestleri
         Assert.Equal({d.S1, d.R1, 0, d.R2, d.B3}, Sorgula("select subeID from kargorotalar where kargoID = " & k("kargoID") & " order by sira").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
         Dim islem = SonIslem(k("kargoID"))
         Assert.Equal({"0", CStr(d.B1), "kargo müşteriden teslim alındı"}, {CStr(islem("kaynaksubeID")), CStr(islem("hedefsubeID")), islem("islem")})
+    End Sub
+
+    <Fact>
+    Public Sub FisKargoNumarasiVeAliciylaBasilir()
+        Dim d As New Dunya
+        Dim id = d.KargoKaydet(d.B1, d.B2, Sub(f)
+                                                Olay(f.btnFisBas, "Click")
+                                                Dim fis = Acik(Of fisalici)()
+                                                Dim no = Sorgula("select max(kargoID) from kargolar").Rows(0)(0)
+                                                Assert.Equal({CStr(no), "Alıcı", d.Ad(d.B2)}, {fis.lblkargoıd.Text, fis.lblad.Text, fis.lblhedefsube.Text})
+                                            End Sub)
     End Sub
 
     <Fact>
@@ -74,13 +81,14 @@ Public Class SubeTestleri
                      Dim f = SubeAc(d, d.B1)
                      DialogdaYap = Sub(dialog)
                                        Dim m = CType(dialog, MusteriBulEkle)
+                                       m.TabControl1.SelectedIndex = 1
                                        m.tbTC.Text = tc
                                        m.tbAd.Text = "Can"
                                        m.tbSoyad.Text = "Er"
                                        m.tbTelefon.Text = "333"
                                        m.tbAdres.Text = "Konak"
                                        Olay(m.btnEkle, "Click")
-                                       Isleyici(m, "TabPage1_Enter")
+                                       m.TabControl1.SelectedIndex = 0
                                        Sec(m.dgvKisiListesi, "tc", tc)
                                        Olay(m.dgvKisiListesi, "DoubleClick")
                                    End Sub
@@ -91,36 +99,62 @@ Public Class SubeTestleri
     End Sub
 
     <Fact>
-    Public Sub KargoSubedenMerkezlerdenGecerekHedefSubeyeIner()
+    Public Sub SecilenKargoSonrakiDuragaGidenAracaYuklenir()
         Dim d As New Dunya
+        Dim diger = d.KargoKaydet(d.B1, d.B2)
         Dim id = d.KargoKaydet(d.B1, d.B3)
         Calistir(Sub()
                      Dim f = SubeAc(d, d.B1)
+                     f.TabControl1.SelectedTab = f.TabPage2
                      Sec(f.dgvMusteridenGelenKargolar, "kargoID", id)
+                     f.btnAracaYükle.Focus()
                      Olay(f.btnAracaYükle, "Click")
-                     Assert.Equal(d.S1, SonIslem(id)("hedefsubeID"))
-                     Assert.Equal(1, Kargo(id)("rotasira"))
+                 End Sub)
+        Assert.Equal({d.B1, d.S1}, {SonIslem(id)("kaynaksubeID"), SonIslem(id)("hedefsubeID")})
+        Assert.Equal({1, 0}, {Kargo(id)("rotasira"), Kargo(diger)("rotasira")})
+    End Sub
+
+    <Fact>
+    Public Sub MerkezlerKargoyuIndirirVeBolgelerArasiAdimiAtlayarakGonderir()
+        Dim d As New Dunya
+        Dim id = d.KargoKaydet(d.B1, d.B3)
+        Sorgula("update kargolar set rotasira = 1 where kargoID = " & id)
+        Sorgula("insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) values (" & id & ", " & d.B1 & ", " & d.S1 & ", 'Araca Yüklendi', 1, '01.01.2026')")
+        Calistir(Sub()
                      For Each merkez In {d.S1, d.R1, d.R2}
                          Dim m As New MerkezEkran
                          m.MerkezBelirle(merkez, d.Ad(merkez), False)
                          m.Show()
                          Sec(m.dgvIndirilecekKargolar, "kargoID", id)
+                         m.btnAractanIndir.Focus()
                          Olay(m.btnAractanIndir, "Click")
-                         Assert.Equal("Araçtan İndirildi", SonIslem(id)("islem"))
-                         m.gonderilecekKargolariGuncelle()
+                         Assert.Equal({"Araçtan İndirildi", CStr(merkez)}, {SonIslem(id)("islem"), CStr(SonIslem(id)("hedefsubeID"))})
+                         m.TabControl1.SelectedTab = m.TabPage2
                          Sec(m.dgvGonderilecekKargolar, "kargoID", id)
+                         m.btnKargoGonder.Focus()
                          Olay(m.btnKargoGonder, "Click")
                          m.Dispose()
                      Next
-                     Assert.Equal(d.B3, SonIslem(id)("hedefsubeID"))
-                     Assert.Equal(5, Kargo(id)("rotasira"))
-                     Dim hedef = SubeAc(d, d.B3)
-                     Sec(hedef.dgvMerkezdenGelenIndirilmemisKargolar, "kargoID", id)
-                     Olay(hedef.btnAractanIndir, "Click")
+                 End Sub)
+        Assert.Equal(5, Kargo(id)("rotasira"))
+        Assert.Equal({d.S1, d.R1, d.R2, d.B3}, Sorgula("select hedefsubeID from kargorotaislemleri where islem like 'Araca Yüklendi%' and kargoID = " & id & " order by islemID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub HedefSubeGelenKargoyuAractanIndirir()
+        Dim d As New Dunya
+        Dim id = d.KargoKaydet(d.B2, d.B1)
+        Sorgula("update kargolar set rotasira = rotatoplam where kargoID = " & id)
+        Sorgula("insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) values (" & id & ", " & d.S1 & ", " & d.B1 & ", 'Araca Yüklendi', 3, '01.01.2026')")
+        Calistir(Sub()
+                     Dim f = SubeAc(d, d.B1)
+                     f.TabControl1.SelectedTab = f.TabPage3
+                     Sec(f.dgvMerkezdenGelenIndirilmemisKargolar, "kargoID", id)
+                     Olay(f.btnAractanIndir, "Click")
                  End Sub)
         Assert.Equal("Kargo Araçtan Başarı ile İndirildi", Mesajlar.Last())
         Assert.True(Kargo(id)("indirildi"))
-        Assert.Equal({d.S1, d.R1, d.R2, d.B3}, Sorgula("select hedefsubeID from kargorotaislemleri where islem like 'Araca Yüklendi%' and kargoID = " & id & " order by islemID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+        Assert.Equal({"Araçtan İndirildi", CStr(d.S1), CStr(d.B1)}, {SonIslem(id)("islem"), CStr(SonIslem(id)("kaynaksubeID")), CStr(SonIslem(id)("hedefsubeID"))})
     End Sub
 
     Private Function SubeyeGelmisKargo(ByVal d As Dunya) As Integer

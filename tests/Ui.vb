@@ -135,7 +135,7 @@ Public Class Dunya
     End Function
 
     ''' <summary>Registers a parcel at a branch's screen, as job 9 does, and returns its number.</summary>
-    Public Function KargoKaydet(ByVal kaynak As Integer, ByVal hedef As Integer, Optional ByVal aliciTC As String = "") As Integer
+    Public Function KargoKaydet(ByVal kaynak As Integer, ByVal hedef As Integer, Optional ByVal sonra As Action(Of SubeEkran) = Nothing) As Integer
         Dim id As Integer
         Calistir(Sub()
                      Dim f As New SubeEkran
@@ -143,12 +143,12 @@ Public Class Dunya
                      f.Show()
                      f.cbHedefSube.SelectedValue = hedef
                      f.tbGonderenTC.Text = "1"
-                     f.tbAliciTC.Text = aliciTC
                      f.tbAliciAd.Text = "Alıcı"
                      f.tbKoliAgirlik.Text = "2"
                      f.tbKoliBoyutu.Text = "3"
                      Olay(f.bt_kaydet, "Click")
                      id = Sorgula("select max(kargoID) from kargolar").Rows(0)(0)
+                     If sonra IsNot Nothing Then sonra(f)
                      f.Dispose()
                  End Sub)
         Return id

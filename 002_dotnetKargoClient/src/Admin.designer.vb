@@ -249,7 +249,7 @@ Partial Class Admin
         '
         Me.lbSubelerdekiAraclariGoster.AutoSize = True
         Me.lbSubelerdekiAraclariGoster.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
-        Me.lbSubelerdekiAraclariGoster.Location = New System.Drawing.Point(379, 140)
+        Me.lbSubelerdekiAraclariGoster.Location = New System.Drawing.Point(379, 9)
         Me.lbSubelerdekiAraclariGoster.Name = "lbSubelerdekiAraclariGoster"
         Me.lbSubelerdekiAraclariGoster.TabIndex = 21
         Me.lbSubelerdekiAraclariGoster.TabStop = True

@@ -243,7 +243,9 @@ Public Class Admin
 
     End Sub
 
-    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabPage1.Enter
+    ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
+    ' rebuilt the list under the user's selection or typing.
+    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         Dim dt As DataTable = Sorgula("select * from merkezlersubeler where ustmerkez = 0")
 
         flpMerkezler.Controls.Clear()

@@ -125,14 +125,16 @@ Public Class MerkezEkran
         gonderilecekKargolariGuncelle()
     End Sub
 
-    Private Sub TabPage2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Enter
+    ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
+    ' rebuilt the list under the user's selection or typing.
+    Private Sub TabPage2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         gonderilecekKargolariGuncelle()
     End Sub
 
     ''' <summary>
-    ''' Enter fires when focus moves into the tab control, not on every tab switch.
+    ''' Refreshes the unload list on every tab switch.
     ''' </summary>
-    Private Sub TabControl1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.Enter
+    Private Sub TabControl1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         indirilecekKargolariGuncelle()
     End Sub
 

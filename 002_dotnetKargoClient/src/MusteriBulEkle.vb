@@ -39,8 +39,9 @@ Public Class MusteriBulEkle
 
     End Sub
 
-    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabPage1.Enter
-        ' Reloading on every tab entry makes customers added on the other tab appear.
+    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+        ' Reloading on every tab change makes customers added on the other tab appear (not on Enter,
+        ' which Mono raises on every focus move inside the page).
         dgvKisiListesi.DataSource = Sorgula("select * from musteriler")
     End Sub
 End Class

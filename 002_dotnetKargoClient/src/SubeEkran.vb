@@ -273,7 +273,9 @@ Public Class SubeEkran
         dgvGelenKargolariGuncelle()
     End Sub
 
-    Private Sub TabPage2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage2.Enter
+    ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
+    ' rebuilt the list under the user's selection or typing.
+    Private Sub TabPage2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         dgvGelenKargolariGuncelle()
     End Sub
 

@@ -11,12 +11,11 @@ Public Class SubeTestleri
         Return Sorgula("select * from kargorotaislemleri where kargoID = " & id & " order by islemID desc").Rows(0)
     End Function
 
-    Private Function SubeAc(ByVal d As Dunya, ByVal id As Integer) As SubeEkran
-        Dim f As New SubeEkran
-        f.SubeSec(id, d.Ad(id), True)
-        f.Show()
-        Return f
-    End Function
+    ''' <summary>Puts a parcel on the vehicle from one stop to the next, as loading it would.</summary>
+    Private Sub AractaOlsun(ByVal id As Integer, ByVal rotasira As String, ByVal kaynak As Integer, ByVal hedef As Integer, ByVal sira As Integer)
+        Sorgula("update kargolar set rotasira = " & rotasira & " where kargoID = " & id)
+        Sorgula("insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) values (" & id & ", " & kaynak & ", " & hedef & ", 'Araca Yüklendi', " & sira & ", '01.01.2026')")
+    End Sub
 
     <Fact>
     Public Sub KargoRotasiylaKaydedilirVeFisiBasilir()
@@ -24,7 +23,7 @@ Public Class SubeTestleri
         Dim tc = "7" & d.Ek.Replace("x", "0")
         MusteriEkle(tc, "Veli", "Kaya", "444", "Bornova")
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      f.cbHedefSube.SelectedValue = d.B3
                      Assert.Equal({d.Ad(d.B1), d.Ad(d.S1), d.Ad(d.R1), d.Ad(d.R2), d.Ad(d.B3), "", "Bölgeler arası mesafe: 500", "Toplam Mesafe: 23 km"}, f.lbRota.Items.Cast(Of String))
                      f.tbAliciTC.Text = tc
@@ -78,7 +77,7 @@ Public Class SubeTestleri
         Dim d As New Dunya
         Dim tc = "8" & d.Ek
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      DialogdaYap = Sub(dialog)
                                        Dim m = CType(dialog, MusteriBulEkle)
                                        m.TabControl1.SelectedIndex = 1
@@ -104,7 +103,7 @@ Public Class SubeTestleri
         Dim diger = d.KargoKaydet(d.B1, d.B2)
         Dim id = d.KargoKaydet(d.B1, d.B3)
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      f.TabControl1.SelectedTab = f.TabPage2
                      Sec(f.dgvMusteridenGelenKargolar, "kargoID", id)
                      f.btnAracaYükle.Focus()
@@ -118,8 +117,7 @@ Public Class SubeTestleri
     Public Sub MerkezlerKargoyuIndirirVeBolgelerArasiAdimiAtlayarakGonderir()
         Dim d As New Dunya
         Dim id = d.KargoKaydet(d.B1, d.B3)
-        Sorgula("update kargolar set rotasira = 1 where kargoID = " & id)
-        Sorgula("insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) values (" & id & ", " & d.B1 & ", " & d.S1 & ", 'Araca Yüklendi', 1, '01.01.2026')")
+        AractaOlsun(id, "1", d.B1, d.S1, 1)
         Calistir(Sub()
                      For Each merkez In {d.S1, d.R1, d.R2}
                          Dim m As New MerkezEkran
@@ -144,10 +142,9 @@ Public Class SubeTestleri
     Public Sub HedefSubeGelenKargoyuAractanIndirir()
         Dim d As New Dunya
         Dim id = d.KargoKaydet(d.B2, d.B1)
-        Sorgula("update kargolar set rotasira = rotatoplam where kargoID = " & id)
-        Sorgula("insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) values (" & id & ", " & d.S1 & ", " & d.B1 & ", 'Araca Yüklendi', 3, '01.01.2026')")
+        AractaOlsun(id, "rotatoplam", d.S1, d.B1, 3)
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      f.TabControl1.SelectedTab = f.TabPage3
                      Sec(f.dgvMerkezdenGelenIndirilmemisKargolar, "kargoID", id)
                      Olay(f.btnAractanIndir, "Click")
@@ -168,7 +165,7 @@ Public Class SubeTestleri
         Dim d As New Dunya
         Dim id = SubeyeGelmisKargo(d)
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      Sec(f.dgvMerkezdenGelenKargolar, "kargoID", id)
                      Olay(f.btnTeslimEt, "Click")
                  End Sub)
@@ -182,7 +179,7 @@ Public Class SubeTestleri
         Dim teslim = SubeyeGelmisKargo(d)
         Dim donen = SubeyeGelmisKargo(d)
         Calistir(Sub()
-                     Dim f = SubeAc(d, d.B1)
+                     Dim f = d.SubeAc(d.B1)
                      For Each id In {teslim, donen}
                          Sec(f.dgvDagitim, "kargoID", id)
                          Olay(f.btnDagitimAracinaYukle, "Click")

@@ -134,13 +134,19 @@ Public Class Dunya
         Return Sorgula("select max(ID) from merkezlersubeler").Rows(0)(0)
     End Function
 
+    ''' <summary>Opens a branch's screen locked to it, as its sign-in does.</summary>
+    Public Function SubeAc(ByVal id As Integer) As SubeEkran
+        Dim f As New SubeEkran
+        f.SubeSec(id, Ad(id), True)
+        f.Show()
+        Return f
+    End Function
+
     ''' <summary>Registers a parcel at a branch's screen, as job 9 does, and returns its number.</summary>
     Public Function KargoKaydet(ByVal kaynak As Integer, ByVal hedef As Integer, Optional ByVal sonra As Action(Of SubeEkran) = Nothing) As Integer
         Dim id As Integer
         Calistir(Sub()
-                     Dim f As New SubeEkran
-                     f.SubeSec(kaynak, Ad(kaynak), True)
-                     f.Show()
+                     Dim f = SubeAc(kaynak)
                      f.cbHedefSube.SelectedValue = hedef
                      f.tbGonderenTC.Text = "1"
                      f.tbAliciAd.Text = "Alıcı"

@@ -4,11 +4,8 @@ Imports System.Data.SqlClient
 Module Fonksiyonlar
     ' Burasi belirli saglama sirket disinda lokal testler icin:
     Dim connetionString = System.Configuration.ConfigurationManager.ConnectionStrings("dotnetKargo").ConnectionString
-    ''' <summary>
-    ''' One connection is created per application domain and shared by every caller of this module.
-    ''' It is opened on first use and never closed here.
-    ''' </summary>
-    Dim connection = New SqlConnection(connetionString)
+    ' Each query opens its own connection and closes it when done: the page serves requests on
+    ' several threads at once, and one shared connection can't run two commands together.
 
     Public Function Sorgula(ByVal sql As String) As DataTable
         Dim da As New SqlDataAdapter
@@ -16,20 +13,22 @@ Module Fonksiyonlar
         Dim cmds As SqlCommand
         Dim dt As DataTable
 
-        If connection.State <> ConnectionState.Open Then
-            connection.Open()
-        Else
+        Using connection As New SqlConnection(connetionString)
+            If connection.State <> ConnectionState.Open Then
+                connection.Open()
+            Else
 
-        End If
-        cmds = New SqlCommand(sql, connection)
+            End If
+            cmds = New SqlCommand(sql, connection)
 
-        da.SelectCommand = cmds
-        ' A statement that returns no result set, such as an insert, leaves ds without tables, so
-        ' the result below is Nothing.
-        da.Fill(ds)
+            da.SelectCommand = cmds
+            ' A statement that returns no result set, such as an insert, leaves ds without tables, so
+            ' the result below is Nothing.
+            da.Fill(ds)
 
-        da.Dispose()
-        cmds.Dispose()
+            da.Dispose()
+            cmds.Dispose()
+        End Using
 
         If ds.Tables.Count > 0 Then
             dt = ds.Tables(0)
@@ -45,19 +44,21 @@ Module Fonksiyonlar
         Dim ds As New DataSet
         Dim cmds As SqlCommand
 
-        If connection.State <> ConnectionState.Open Then
-            connection.Open()
-        End If
-        cmds = New SqlCommand(sql, connection)
-        ' The caller's parameters stay attached to this command after Dispose, so each
-        ' SqlParameter object can serve only one call.
-        cmds.Parameters.AddRange(parametreler)
+        Using connection As New SqlConnection(connetionString)
+            If connection.State <> ConnectionState.Open Then
+                connection.Open()
+            End If
+            cmds = New SqlCommand(sql, connection)
+            ' The caller's parameters stay attached to this command after Dispose, so each
+            ' SqlParameter object can serve only one call.
+            cmds.Parameters.AddRange(parametreler)
 
-        da.SelectCommand = cmds
-        da.Fill(ds)
+            da.SelectCommand = cmds
+            da.Fill(ds)
 
-        da.Dispose()
-        cmds.Dispose()
+            da.Dispose()
+            cmds.Dispose()
+        End Using
 
         If ds.Tables.Count > 0 Then
             Return ds.Tables(0)
@@ -134,9 +135,10 @@ Module Fonksiyonlar
 
 
         rota.Add(subeA)
-        ' a(1) is always A's direct parent, because a was built with the start included.
+        ' a(1) is always A's direct parent, because a was built with the start included. When A
+        ' is the common parent, as from a centre to its own branch or from A to A, there is no climb.
         gidilecekPartOneVal = a(1)
-        Do While (True)
+        Do While (subeA <> ortakParent)
             If gidilecekPartOneVal <> ortakParent Then
                 rota.Add(gidilecekPartOneVal)
                 dt = Sorgula("select * from merkezlersubeler where ID = " & gidilecekPartOneVal)

@@ -102,7 +102,14 @@ Public Class AdminTestleri
         Assert.Equal({"Üst Merkez Seçmediniz", "Merkez adı boş olamaz", "Şifre boş olamaz", "ekledim galiba"}, Mesajlar)
         Dim yeni = Sorgula("select * from merkezlersubeler where Adi = '" & ad & "'").Rows(0)
         Assert.Equal({d.R2, 1, 40}, {yeni("ustMerkez"), yeni("kademe"), yeni("ustMerkezMesafe")})
-        Assert.Equal(1, Sorgula("select count(*) from merkezlersubeler where kullaniciadi = '" & ad & "' and sifre = 'sifre' and merkezmi = 1").Rows(0)(0))
+        Assert.DoesNotContain("sifre", CStr(yeni("sifre")))
+        Calistir(Sub()
+                     GirisEkrani.Show()
+                     GirisEkrani.tbKullaniciAdi.Text = ad
+                     GirisEkrani.tbSifre.Text = "sifre"
+                     Olay(GirisEkrani.btnGiris, "Click")
+                     Assert.Equal(ad, Acik(Of MerkezEkran)().Text)
+                 End Sub)
     End Sub
 
     <Fact>
@@ -118,16 +125,20 @@ Public Class AdminTestleri
                      YonetimPaneli.tbSifre.Text = "123"
                      YonetimPaneli.tbMesafe.Text = "on"
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
-                     YonetimPaneli.tbMesafe.Text = "15"
+                     ' A comma is the decimal separator here.
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+                     YonetimPaneli.tbMesafe.Text = "15,0"
                      YonetimPaneli.tvSubeler.SelectedNode = YonetimPaneli.tvSubeler.Nodes.Find(d.B3, True).First()
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
                      YonetimPaneli.tvSubeler.SelectedNode = YonetimPaneli.tvSubeler.Nodes.Find(d.S1, True).First()
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
+                     Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
                  End Sub)
         Assert.Equal({"Şube adı bu kadar kısa olamaz", "Mesafe alanına numerik bir değer girmelisiniz", "Şubeler yalnızca merkezlere eklenebilir.", "şubeyi ekledim galiba"}, Mesajlar)
         Dim yeni = Sorgula("select * from merkezlersubeler where Adi = '" & ad & "'").Rows(0)
         Assert.Equal({d.S1, 2, 15}, {yeni("ustMerkez"), yeni("kademe"), yeni("ustMerkezMesafe")})
         Assert.False(yeni("merkezmi"))
+        Assert.NotEqual("123", yeni("sifre"))
     End Sub
 
     <Fact>

@@ -15,6 +15,9 @@ Public Class FonksiyonlarTestleri
         Assert.Empty(Web.Sorgula("select Adi from merkezlersubeler where ID = @id", New SqlParameter("@id", "0")).Rows)
         Assert.Null(Web.Sorgula("update merkezlersubeler set kademe = kademe where ID = " & d.B1))
         Assert.Throws(Of SqlException)(Sub() Web.Sorgula("select * from olmayan"))
+        ' The page serves requests on several threads at once.
+        Dim ad = d.Ad(d.B3)
+        Threading.Tasks.Parallel.For(0, 40, Sub(i) Assert.Equal(ad, Web.Sorgula("select Adi from merkezlersubeler where ID = " & d.B3).Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -30,6 +33,8 @@ Public Class FonksiyonlarTestleri
             Assert.Equal(0, ortaklar(i)(d.B1, d.B3))
             Assert.Equal({d.B1, d.S1, d.R1, d.B2}, rotalar(i)(d.B1, d.B2))
             Assert.Equal({d.B3, d.R2, 0, d.R1, d.S1, d.B1}, rotalar(i)(d.B3, d.B1))
+            Assert.Equal({d.R1, d.S1, d.B1}, rotalar(i)(d.R1, d.B1))
+            Assert.Equal({d.B2}, rotalar(i)(d.B2, d.B2))
         Next
     End Sub
 

@@ -65,11 +65,23 @@ Public Class SubeTestleri
         Calistir(Sub()
                      Dim f As New SubeEkran
                      f.SubeSec(d.B1, d.Ad(d.B1), True)
+                     f.tbKoliAgirlik.Text = ""
+                     Olay(f.bt_kaydet, "Click")
                      f.tbKoliAgirlik.Text = "1"
+                     f.tbKoliBoyutu.Text = "bir"
+                     Olay(f.bt_hesapla, "Click")
                      f.tbKoliBoyutu.Text = "1"
                      Olay(f.bt_kaydet, "Click")
                  End Sub)
-        Assert.Equal({"Hedef Şube Seçmediniz"}, Mesajlar)
+        Dim olcu = "Koli ağırlığı ve boyutu için numerik bir değer girmelisiniz"
+        Assert.Equal({olcu, olcu, "Hedef Şube Seçmediniz"}, Mesajlar)
+    End Sub
+
+    <Fact>
+    Public Sub AyniSubeyeGidenKargoRotasizKaydedilir()
+        Dim d As New Dunya
+        Dim id = d.KargoKaydet(d.B2, d.B2)
+        Assert.Equal({CStr(d.B2), "0"}, {CStr(Kargo(id)("aliciSube")), CStr(Kargo(id)("rotatoplam"))})
     End Sub
 
     <Fact>
@@ -166,6 +178,10 @@ Public Class SubeTestleri
         Dim id = SubeyeGelmisKargo(d)
         Calistir(Sub()
                      Dim f = d.SubeAc(d.B1)
+                     f.dgvMerkezdenGelenKargolar.ClearSelection()
+                     Olay(f.btnTeslimEt, "Click")
+                     Assert.Equal("Bir kargo seçmelisiniz", Mesajlar.Last())
+                     Assert.False(Kargo(id)("teslimedildi"))
                      Sec(f.dgvMerkezdenGelenKargolar, "kargoID", id)
                      Olay(f.btnTeslimEt, "Click")
                  End Sub)
@@ -180,6 +196,8 @@ Public Class SubeTestleri
         Dim donen = SubeyeGelmisKargo(d)
         Calistir(Sub()
                      Dim f = d.SubeAc(d.B1)
+                     Olay(f.btnTeslimEdildi, "Click")
+                     Assert.Equal("Bir kargo seçmelisiniz", Mesajlar.Last())
                      For Each id In {teslim, donen}
                          Sec(f.dgvDagitim, "kargoID", id)
                          Olay(f.btnDagitimAracinaYukle, "Click")

@@ -49,7 +49,7 @@ Public Class Admin
             Dim merkezID = lb.Name.Substring(1)
             Dim merkezAdi = lb.Text
 
-            query &= "(" & sonId & ", " & merkezID & ", " & merkezAdi & "), "
+            query &= "(" & sonId & ", " & merkezID & ", " & Str(CDbl(merkezAdi)) & "), "
         Next
         If flpMerkezler.Controls.Count > 0 Then
             query = query.Substring(0, query.Length - 2)
@@ -93,7 +93,7 @@ Public Class Admin
 
         Dim secilenKademe = dsMerkezler.Rows.Find(tvMerkezler.SelectedNode.Name)("kademe")
         Debug.Print("secilenID:  " & secilenID & " secilenKademe: " & secilenKademe)
-        Sorgula("insert into merkezlersubeler (Adi, ustMerkez, kademe, ustMerkezMesafe,merkezmi,kullaniciadi,sifre) values ('" & temizle(tbAltMerkezAdi.Text) & "'," & secilenID & "," & (secilenKademe + 1) & ", " & tbAltMerkezMesafe.Text & ", 'true','" & temizle(tbAltMerkezKullaniciAdi.Text) & "','" & temizle(tbAltMerkezSifre.Text) & "')")
+        Sorgula("insert into merkezlersubeler (Adi, ustMerkez, kademe, ustMerkezMesafe,merkezmi,kullaniciadi,sifre) values ('" & temizle(tbAltMerkezAdi.Text) & "'," & secilenID & "," & (secilenKademe + 1) & ", " & Str(CDbl(tbAltMerkezMesafe.Text)) & ", 'true','" & temizle(tbAltMerkezKullaniciAdi.Text) & "','" & SifreOzeti(tbAltMerkezSifre.Text) & "')")
         MsgBox("ekledim galiba", MsgBoxStyle.Information, "Hata")
         TreeViewGuncelleMerkezler(tvMerkezler)
         TreeViewGuncelleSubeler(tvSubeler)
@@ -209,7 +209,7 @@ Public Class Admin
 
         Dim secilenKademe = dsMerkezler.Rows.Find(tvSubeler.SelectedNode.Name)("kademe")
         Debug.Print("secilenID:  " & secilenID & " secilenKademe: " & secilenKademe)
-        Sorgula("insert into merkezlersubeler (Adi, ustMerkez, kademe,merkezmi,ustMerkezMesafe,kullaniciadi,sifre) values ('" & temizle(tbSubeAdi.Text) & "'," & secilenID & "," & (secilenKademe + 1) & ", 'false', " & tbMesafe.Text & ",'" & temizle(tbKullaniciAdi.Text) & "','" & temizle(tbSifre.Text) & "')")
+        Sorgula("insert into merkezlersubeler (Adi, ustMerkez, kademe,merkezmi,ustMerkezMesafe,kullaniciadi,sifre) values ('" & temizle(tbSubeAdi.Text) & "'," & secilenID & "," & (secilenKademe + 1) & ", 'false', " & Str(CDbl(tbMesafe.Text)) & ",'" & temizle(tbKullaniciAdi.Text) & "','" & SifreOzeti(tbSifre.Text) & "')")
         MsgBox("şubeyi ekledim galiba", MsgBoxStyle.Information, "Hata")
         TreeViewGuncelleSubeler(tvSubeler)
 

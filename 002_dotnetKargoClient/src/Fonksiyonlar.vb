@@ -72,11 +72,12 @@ Module Fonksiyonlar
         Dim SubeBparentlar As List(Of Integer) = UstIDleriBul(subeB)
 
         sonuc.Add(subeA)
-        ' Index 1 is A's direct parent, because UstIDleriBul lists A itself first.
+        ' Index 1 is A's direct parent, because UstIDleriBul lists A itself first. When A is the
+        ' common parent, as from a centre to its own branch or from A to A, there is no climb.
         Dim sonID As Integer = subeAparentlar(1)
 
 
-        While True
+        While subeA <> ustMerkez
             If sonID <> ustMerkez Then
                 sonuc.Add(sonID)
                 Dim veriTablosu As DataTable = Sorgula("select * from merkezlersubeler where ID = " & sonID)
@@ -127,6 +128,29 @@ Module Fonksiyonlar
         Else
             Return "Bölge Merkezleri Arası"
         End If
+    End Function
+
+    ''' <summary>
+    ''' A password as it is stored: a random salt and its PBKDF2 digest, in Base64 as "salt:digest".
+    ''' </summary>
+    Public Function SifreOzeti(ByVal sifre As String, Optional ByVal tuz As Byte() = Nothing) As String
+        If tuz Is Nothing Then
+            tuz = New Byte(11) {}
+            Security.Cryptography.RandomNumberGenerator.Create().GetBytes(tuz)
+        End If
+        Using ozet As New Security.Cryptography.Rfc2898DeriveBytes(sifre, tuz, 10000)
+            Return Convert.ToBase64String(tuz) & ":" & Convert.ToBase64String(ozet.GetBytes(20))
+        End Using
+    End Function
+
+    ''' <summary>Whether a password matches what SifreOzeti stored for it.</summary>
+    Public Function SifreDogrula(ByVal sifre As String, ByVal kayitli As Object) As Boolean
+        If IsDBNull(kayitli) Then Return False
+        Dim kayit As String = CStr(kayitli).TrimEnd()
+        Dim parcalar = kayit.Split(":"c)
+        ' A password saved before digests were stored is compared as it stands.
+        If parcalar.Length <> 2 OrElse parcalar(0).Length <> 16 OrElse parcalar(1).Length <> 28 Then Return sifre = kayit
+        Return SifreOzeti(sifre, Convert.FromBase64String(parcalar(0))) = kayit
     End Function
 
     Public Sub MusteriEkle(ByVal tc As String, ByVal ad As String, ByVal soyad As String, ByVal telefon As String, ByVal adres As String)

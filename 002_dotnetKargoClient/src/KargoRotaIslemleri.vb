@@ -50,6 +50,7 @@ Public Class KargoRotaIslemleri
         Next
     End Sub
     Private Sub dgvKargoRotaIslemler_DoubleClick(sender As Object, e As EventArgs) Handles dgvKargoRotaIslemler.DoubleClick
+        If dgvKargoRotaIslemler.SelectedCells.Count = 0 Then Exit Sub
         Dim secilenSatir As Integer = dgvKargoRotaIslemler.SelectedCells.Item(0).RowIndex
         Dim id As Object = dgvKargoRotaIslemler.Rows(secilenSatir).Cells("hedefsubeID").GetEditedFormattedValue(secilenSatir, DataGridViewDataErrorContexts.Display)
         ' A destination of 0 is the customer, so there is no screen to open.

@@ -1,7 +1,7 @@
 Public Class Login
     Public Sub gir()
         Dim kullanicilar As DataTable
-        If tbKullaniciAdi.Text = "a" And tbSifre.Text = "1" Then
+        If tbKullaniciAdi.Text = My.Settings.AdminKullaniciAdi And tbSifre.Text = My.Settings.AdminSifre Then
             Me.Hide()
             tbKullaniciAdi.Text = "Kullanıcı Adı"
             tbSifre.Text = "Şifre"
@@ -9,7 +9,11 @@ Public Class Login
             Admin.Show()
 
         Else
-            kullanicilar = Sorgula("select * from merkezlersubeler where kullaniciadi = '" & temizle(tbKullaniciAdi.Text) & "' and sifre='" & temizle(tbSifre.Text) & "'")
+            kullanicilar = Sorgula("select * from merkezlersubeler where kullaniciadi = '" & temizle(tbKullaniciAdi.Text) & "'")
+            ' Passwords are stored as digests (SifreOzeti), so they are checked here, not in SQL.
+            For Each satir In kullanicilar.Select()
+                If Not SifreDogrula(tbSifre.Text, satir("sifre")) Then kullanicilar.Rows.Remove(satir)
+            Next
 
             If kullanicilar.Rows.Count < 1 Then
 

@@ -118,7 +118,7 @@ Public Class MerkezEkran
         sorgula(oncekiIslem)
 
         Dim yeniRotaIslemiSorgu = "insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira, tarih) " &
-            "values (" & kargoID & "," & merkezID & "," & sonrakiSubeID & ",'Araca Yüklendi'," & currentRotaSira + 1 & ", '" & Date.Now & "')"
+            "values (" & kargoID & "," & merkezID & "," & sonrakiSubeID & ",'Araca Yüklendi'," & currentRotaSira + addedSira & ", '" & Date.Now & "')"
         sorgula(yeniRotaIslemiSorgu)
         Dim sorgu = "update kargolar set rotasira = rotasira + " & addedSira & " where kargoID = " & kargoID
         sorgula(sorgu)

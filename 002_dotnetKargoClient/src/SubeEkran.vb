@@ -13,7 +13,7 @@ Public Class SubeEkran
     Dim cagrimTipi As String
 
     Private Sub bt_kaydet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_kaydet.Click
-        FaturaTutariniHesapla()
+        If Not FaturaTutariniHesapla() Then Return
         If subeGuncellensinMi Then gonderenSubeID = cbGonderenSube.SelectedValue
         If rotaSubeIDleri Is Nothing Then
             MsgBox("Hedef Şube Seçmediniz", MsgBoxStyle.Exclamation)
@@ -44,9 +44,10 @@ Public Class SubeEkran
                                          & adresTeslimmi & "', " _
                                          & adresAlimlimi & ", 0, " _
                                          & rotaSubeIDleri.Count & ",'" & DateTime.Now & "')"
-        sorgula(sorguKargoEkle)
 
-        Dim kargolar As DataTable = sorgula("select MAX(kargoID) as sonkargo from kargolar")
+        ' SCOPE_IDENTITY in the same batch gives this insert's number, even when another branch
+        ' saves a parcel at the same time.
+        Dim kargolar As DataTable = sorgula(sorguKargoEkle & "; select SCOPE_IDENTITY() as sonkargo")
         Dim kargoID = kargolar.Rows(0)("sonkargo")
 
         Dim sira As Integer = 1
@@ -56,7 +57,8 @@ Public Class SubeEkran
             sira = sira + 1
         Next
         sQuery = sQuery.Substring(0, sQuery.Length - 2)
-        sorgula(sQuery)
+        ' A parcel for this same branch has no route steps.
+        If rotaSubeIDleri.Count > 0 Then sorgula(sQuery)
 
         Dim sorgu = "insert into kargorotaislemleri (kargoID, kaynaksubeID, hedefsubeID, islem, sira,tarih) values (" & kargoID & ",0," & gonderenSubeID & ",'kargo müşteriden teslim alındı', 0, '" & DateTime.Now & "')"
         sorgula(sorgu)
@@ -158,7 +160,8 @@ Public Class SubeEkran
             lbRota.Visible = True
 
         Catch ex As Exception
-
+            ' A route that could not be worked out in full is not kept for saving.
+            rotaSubeIDleri = Nothing
         End Try
     End Sub
 
@@ -222,9 +225,14 @@ Public Class SubeEkran
         FaturaTutariniHesapla()
     End Sub
 
-    Sub FaturaTutariniHesapla()
+    Function FaturaTutariniHesapla() As Boolean
+        If Not IsNumeric(tbKoliAgirlik.Text) Or Not IsNumeric(tbKoliBoyutu.Text) Then
+            MsgBox("Koli ağırlığı ve boyutu için numerik bir değer girmelisiniz", MsgBoxStyle.Exclamation)
+            Return False
+        End If
         tbFaturaTutar.Text = CDbl(tbKoliAgirlik.Text) * CDbl(tbKoliBoyutu.Text)
-    End Sub
+        Return True
+    End Function
     Private Sub bt_İPTAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_İPTAL.Click
         tbAliciAd.Text = ""
         tbAliciAdres.Text = ""
@@ -280,6 +288,10 @@ Public Class SubeEkran
     End Sub
 
     Private Sub btnTeslimEt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeslimEt.Click
+        If dgvMerkezdenGelenKargolar.SelectedCells.Count < 1 Then
+            MsgBox("Bir kargo seçmelisiniz", MsgBoxStyle.Exclamation)
+            Return
+        End If
 
         Dim rowNumber As Integer = dgvMerkezdenGelenKargolar.SelectedCells(0).RowIndex
         Dim kargoID = dgvMerkezdenGelenKargolar.Rows(rowNumber).Cells("kargoID").GetEditedFormattedValue(rowNumber, DataGridViewDataErrorContexts.Display)
@@ -436,6 +448,10 @@ Public Class SubeEkran
     End Sub
 
     Private Sub btnTeslimEdildi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeslimEdildi.Click
+        If dgvDagitimdanDonus.SelectedCells.Count < 1 Then
+            MsgBox("Bir kargo seçmelisiniz", MsgBoxStyle.Exclamation)
+            Return
+        End If
         Dim rowNumber As Integer = dgvDagitimdanDonus.SelectedCells(0).RowIndex
         Dim kargoID = dgvDagitimdanDonus.Rows(rowNumber).Cells("kargoID").GetEditedFormattedValue(rowNumber, DataGridViewDataErrorContexts.Display)
         Dim sorgu1 = "update kargolar set teslimedildi = 1, teslimtarihi = '" & DateTime.Now & "' where kargoID = " & kargoID

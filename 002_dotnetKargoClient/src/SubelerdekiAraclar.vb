@@ -65,6 +65,7 @@ Public Class SubelerdekiAraclar
     Private Sub btnAraciSubeyeEkle_Click(sender As Object, e As EventArgs) Handles btnAraciSubeyeEkle.Click
         Dim seciliArac As Object = lbMusaitAraclar.SelectedValue
         Dim seciliSube As Object = lbSubeler.SelectedValue
+        If seciliArac Is Nothing Or seciliSube Is Nothing Then Exit Sub
         Sorgula("update araclar set sube = " & seciliSube & " where aracID = " & seciliArac)
         VerilerlGuncelle()
     End Sub

@@ -49,6 +49,24 @@ Namespace My
                 Return CType(Me("dotnetKargoConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("a")>  _
+        Public ReadOnly Property AdminKullaniciAdi() As String
+            Get
+                Return CType(Me("AdminKullaniciAdi"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public ReadOnly Property AdminSifre() As String
+            Get
+                Return CType(Me("AdminSifre"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

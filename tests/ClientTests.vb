@@ -126,13 +126,14 @@ Public Class AdminTestleri
                      YonetimPaneli.tbMesafe.Text = "on"
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
                      ' A comma is the decimal separator here.
+                     Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
                      Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
                      YonetimPaneli.tbMesafe.Text = "15,0"
                      YonetimPaneli.tvSubeler.SelectedNode = YonetimPaneli.tvSubeler.Nodes.Find(d.B3, True).First()
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
                      YonetimPaneli.tvSubeler.SelectedNode = YonetimPaneli.tvSubeler.Nodes.Find(d.S1, True).First()
                      Olay(YonetimPaneli.tbSubeEkle, "Click")
-                     Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = kultur
                  End Sub)
         Assert.Equal({"Şube adı bu kadar kısa olamaz", "Mesafe alanına numerik bir değer girmelisiniz", "Şubeler yalnızca merkezlere eklenebilir.", "şubeyi ekledim galiba"}, Mesajlar)
         Dim yeni = Sorgula("select * from merkezlersubeler where Adi = '" & ad & "'").Rows(0)

@@ -30,12 +30,16 @@ Public Class SubeTestleri
                      Isleyici(f, "tbAliciTC_Leave")
                      Assert.Equal("Bornova", f.tbAliciAdres.Text)
                      f.tbGonderenTC.Text = "11"
-                     f.tbKoliAgirlik.Text = "2"
+                     ' A comma is the decimal separator here.
+                     Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+                     f.tbKoliAgirlik.Text = "2,5"
                      f.tbKoliBoyutu.Text = "3"
                      Olay(f.bt_hesapla, "Click")
-                     Assert.Equal("6", f.tbFaturaTutar.Text)
+                     Assert.Equal("7,5", f.tbFaturaTutar.Text)
                      Assert.False(f.btnFisBas.Enabled)
                      Olay(f.bt_kaydet, "Click")
+                     Threading.Thread.CurrentThread.CurrentCulture = kultur
                      Assert.True(f.btnFisBas.Enabled)
                      Olay(f.bt_İPTAL, "Click")
                      Assert.Equal("", f.tbAliciTC.Text & f.tbKoliAgirlik.Text & f.tbFaturaTutar.Text)
@@ -43,6 +47,7 @@ Public Class SubeTestleri
         Assert.Equal({"Kargo Başarıyla Eklendi"}, Mesajlar)
         Dim k = Kargo(Sorgula("select max(kargoID) from kargolar").Rows(0)(0))
         Assert.Equal({"11", tc, CStr(d.B1), CStr(d.B3), "5", "0"}, {k("gonderenTC"), k("aliciTC"), CStr(k("gonderenSube")), CStr(k("aliciSube")), CStr(k("rotatoplam")), CStr(k("rotasira"))})
+        Assert.Equal({2.5, 7.5}, {k("urunAgirlik"), k("ucret")})
         Assert.Equal({d.S1, d.R1, 0, d.R2, d.B3}, Sorgula("select subeID from kargorotalar where kargoID = " & k("kargoID") & " order by sira").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
         Dim islem = SonIslem(k("kargoID"))
         Assert.Equal({"0", CStr(d.B1), "kargo müşteriden teslim alındı"}, {CStr(islem("kaynaksubeID")), CStr(islem("hedefsubeID")), islem("islem")})

@@ -37,10 +37,10 @@ Public Class SubeEkran
                                          & temizle(cbKargoTuru.Text) & "', '" _
                                          & temizle(cbFaturaTuru.Text) & "', '" _
                                          & temizle(tbKargoIcerigi.Text) & "', '" _
-                                         & temizle(tbKoliBoyutu.Text) & "', '" _
-                                          & temizle(tbKoliAgirlik.Text) & "', '" _
+                                         & Str(CDbl(tbKoliBoyutu.Text)) & "', '" _
+                                          & Str(CDbl(tbKoliAgirlik.Text)) & "', '" _
                                          & temizle(cbOdemeTuru.Text) & "', '" _
-                                         & temizle(tbFaturaTutar.Text) & "', '" _
+                                         & Str(CDbl(tbFaturaTutar.Text)) & "', '" _
                                          & adresTeslimmi & "', " _
                                          & adresAlimlimi & ", 0, " _
                                          & rotaSubeIDleri.Count & ",'" & DateTime.Now & "')"

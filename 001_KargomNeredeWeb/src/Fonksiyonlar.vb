@@ -14,11 +14,7 @@ Module Fonksiyonlar
         Dim dt As DataTable
 
         Using connection As New SqlConnection(connetionString)
-            If connection.State <> ConnectionState.Open Then
-                connection.Open()
-            Else
-
-            End If
+            connection.Open()
             cmds = New SqlCommand(sql, connection)
 
             da.SelectCommand = cmds
@@ -45,9 +41,7 @@ Module Fonksiyonlar
         Dim cmds As SqlCommand
 
         Using connection As New SqlConnection(connetionString)
-            If connection.State <> ConnectionState.Open Then
-                connection.Open()
-            End If
+            connection.Open()
             cmds = New SqlCommand(sql, connection)
             ' The caller's parameters stay attached to this command after Dispose, so each
             ' SqlParameter object can serve only one call.

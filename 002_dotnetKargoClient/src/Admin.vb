@@ -17,12 +17,10 @@ Public Class Admin
 
         For Each fp As FlowLayoutPanel In flpMerkezler.Controls
 
-            Dim lb, tb As Control ' buradaki lb et label tb et textbox
-            lb = fp.Controls(1)
-            Dim merkezID = lb.Name.Substring(1)
-            Dim merkezAdi = lb.Text
+            Dim tb As Control
+            tb = fp.Controls(1)
 
-            If Not IsNumeric(lb.Text) Then
+            If Not IsNumeric(tb.Text) Then
                 MsgBox("Ana Merkez Alanlarına Olan Uzaklığı Girmelisiniz!", MsgBoxStyle.Exclamation)
 
                 Exit Sub
@@ -44,12 +42,12 @@ Public Class Admin
         query = "insert into merkezbolgemesafeler values "
         For Each fp As FlowLayoutPanel In flpMerkezler.Controls
 
-            Dim lb, tb As Control ' buradaki lb et label tb et textbox
-            lb = fp.Controls(1)
-            Dim merkezID = lb.Name.Substring(1)
-            Dim merkezAdi = lb.Text
+            Dim tb As Control
+            tb = fp.Controls(1)
+            Dim merkezID = tb.Name.Substring(1)
+            Dim mesafe = tb.Text
 
-            query &= "(" & sonId & ", " & merkezID & ", " & Str(CDbl(merkezAdi)) & "), "
+            query &= "(" & sonId & ", " & merkezID & ", " & Str(CDbl(mesafe)) & "), "
         Next
         If flpMerkezler.Controls.Count > 0 Then
             query = query.Substring(0, query.Length - 2)
@@ -98,9 +96,8 @@ Public Class Admin
         TreeViewGuncelleMerkezler(tvMerkezler)
         TreeViewGuncelleSubeler(tvSubeler)
 
-        Dim eklenenNode As New TreeNode
-        eklenenNode = tvMerkezler.Nodes.Find(secilenID, True).First
-        tvMerkezler.SelectedNode = eklenenNode
+        Dim secilenNode As TreeNode = tvMerkezler.Nodes.Find(secilenID, True).First
+        tvMerkezler.SelectedNode = secilenNode
 
 
         tvMerkezler.SelectedNode.Expand()
@@ -213,9 +210,8 @@ Public Class Admin
         MsgBox("şubeyi ekledim galiba", MsgBoxStyle.Information, "Hata")
         TreeViewGuncelleSubeler(tvSubeler)
 
-        Dim eklenenNode As New TreeNode
-        eklenenNode = tvSubeler.Nodes.Find(secilenID, True).First
-        tvSubeler.SelectedNode = eklenenNode
+        Dim secilenNode As TreeNode = tvSubeler.Nodes.Find(secilenID, True).First
+        tvSubeler.SelectedNode = secilenNode
 
 
         tvSubeler.SelectedNode.Expand()
@@ -245,7 +241,7 @@ Public Class Admin
 
     ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
     ' rebuilt the list under the user's selection or typing.
-    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         Dim dt As DataTable = Sorgula("select * from merkezlersubeler where ustmerkez = 0")
 
         flpMerkezler.Controls.Clear()
@@ -334,9 +330,8 @@ Public Class Admin
         MsgBox("ekledim galiba", MsgBoxStyle.Information, "Hata")
         TreeViewGuncelleMerkezler(tvMerkezler)
         TreeViewGuncelleSubeler(tvSubeler)
-        Dim eklenenNode As New TreeNode
-        eklenenNode = tvMerkezler.Nodes.Find(secilenID, True).First
-        tvMerkezler.SelectedNode = eklenenNode
+        Dim secilenNode As TreeNode = tvMerkezler.Nodes.Find(secilenID, True).First
+        tvMerkezler.SelectedNode = secilenNode
 
         tvMerkezler.SelectedNode.Expand()
         tbAltMerkezAdi.Text = ""

@@ -30,11 +30,11 @@ Public Class MerkezEkran
             ' A route step whose branch reads 0 is skipped. The branch two steps ahead is shown
             ' instead, matching the +2 that btnKargoGonder_Click applies to rotasira.
             If sonrakiSubeID = 0 Then
-                Dim a = "select kargorotalar.subeID as sonrakiSubeID, merkezlersubeler.Adi as sonrakiSubeAdi from kargolar " &
+                Dim sonrakiSubeSorgu = "select kargorotalar.subeID as sonrakiSubeID, merkezlersubeler.Adi as sonrakiSubeAdi from kargolar " &
                                 "left join kargorotalar on (kargolar.kargoID = kargorotalar.kargoID and kargolar.rotasira + 2 = kargorotalar.sira)" &
                                "left join merkezlersubeler on (kargorotalar.subeID = merkezlersubeler.ID)" &
                                "where kargolar.kargoID = " & kargoID
-                Dim dt As DataTable = sorgula(a)
+                Dim dt As DataTable = sorgula(sonrakiSubeSorgu)
                 ' Rows(0) assumes the parcel exists; the left join then always yields at least one
                 ' row.
                 Dim dr As DataRow = dt.Rows(0)
@@ -93,10 +93,10 @@ Public Class MerkezEkran
         Dim rowIndex = dgvGonderilecekKargolar.SelectedCells(0).RowIndex
         Dim kargoID = dgvGonderilecekKargolar.Rows(rowIndex).Cells("kargoID").GetEditedFormattedValue(rowIndex, DataGridViewDataErrorContexts.Display)
 
-        Dim a As String = "select kargolar.kargoID, rotasira, kargorotalar.* from kargolar " &
+        Dim rotaSorgu As String = "select kargolar.kargoID, rotasira, kargorotalar.* from kargolar " &
         " left join kargorotalar on (kargolar.kargoID = kargorotalar.kargoID and kargolar.rotasira + 1 = kargorotalar.sira)" &
        " where kargolar.kargoID = " & kargoID
-        Dim dt As DataTable = sorgula(a)
+        Dim dt As DataTable = sorgula(rotaSorgu)
         Dim dr As DataRow = dt.Rows(0)
         Dim addedSira As Integer = 1
         ' If the next step's branch is 0, rotasira moves by 2. For example, with rotasira 3 and
@@ -127,14 +127,14 @@ Public Class MerkezEkran
 
     ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
     ' rebuilt the list under the user's selection or typing.
-    Private Sub TabPage2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         gonderilecekKargolariGuncelle()
     End Sub
 
     ''' <summary>
     ''' Refreshes the unload list on every tab switch.
     ''' </summary>
-    Private Sub TabControl1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         indirilecekKargolariGuncelle()
     End Sub
 

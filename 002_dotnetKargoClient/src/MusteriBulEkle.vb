@@ -39,7 +39,7 @@ Public Class MusteriBulEkle
 
     End Sub
 
-    Private Sub TabPage1_Enter(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         ' Reloading on every tab change makes customers added on the other tab appear (not on Enter,
         ' which Mono raises on every focus move inside the page).
         dgvKisiListesi.DataSource = Sorgula("select * from musteriler")

@@ -8,7 +8,7 @@ Public Class SubeEkran
 
     Dim gonderenSubeID As Integer
     Dim subeGuncellensinMi As Boolean = True
-    Dim kapatilicaLogin As Boolean = False
+    Dim kapatilincaLogin As Boolean = False
     Dim kaydedilenKargoID As Integer
     Dim cagrimTipi As String
 
@@ -89,7 +89,7 @@ Public Class SubeEkran
         gonderenSubeID = subeID
         Me.Text = subeAdi
         If kilitle Then cbGonderenSube.Enabled = False
-        If kilitle Then kapatilicaLogin = True
+        If kilitle Then kapatilincaLogin = True
 
     End Sub
 
@@ -283,7 +283,7 @@ Public Class SubeEkran
 
     ' Tab changes, not Enter: Mono raises Enter on every focus move inside the page, which
     ' rebuilt the list under the user's selection or typing.
-    Private Sub TabPage2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         dgvGelenKargolariGuncelle()
     End Sub
 
@@ -346,8 +346,8 @@ Public Class SubeEkran
         dgvGelenKargolariGuncelle()
     End Sub
 
-    Private Function bolgelerArasiMesafeHesapla(ByVal p1 As Integer, ByVal p2 As Integer) As Double
-        Dim b1MesafeTablosu As DataTable = sorgula("select * from merkezbolgemesafeler where (merkez1 = " & p1 & " and merkez2 = " & p2 & ") or(merkez2 = " & p1 & " and merkez1 = " & p2 & ")")
+    Private Function bolgelerArasiMesafeHesapla(ByVal merkez1 As Integer, ByVal merkez2 As Integer) As Double
+        Dim b1MesafeTablosu As DataTable = sorgula("select * from merkezbolgemesafeler where (merkez1 = " & merkez1 & " and merkez2 = " & merkez2 & ") or(merkez2 = " & merkez1 & " and merkez1 = " & merkez2 & ")")
         Return b1MesafeTablosu.Rows(0)("mesafe")
     End Function
 
@@ -468,14 +468,14 @@ Public Class SubeEkran
     End Sub
 
     Private Sub SubeEkran_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        If kapatilicaLogin Then Login.Show()
+        If kapatilincaLogin Then Login.Show()
     End Sub
 
     Private Sub dgvDagitimdanDonus_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDagitimdanDonus.CellContentClick
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFisBas.Click
+    Private Sub btnFisBas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFisBas.Click
 
         Dim fis As New fisalici
         fis.kargoID = kaydedilenKargoID

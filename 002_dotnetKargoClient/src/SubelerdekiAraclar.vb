@@ -4,9 +4,9 @@ Public Class SubelerdekiAraclar
     Dim dtAraclarSay As DataTable
     Dim dtMusaitAraclar As DataTable
     Private Sub SubelerdekiAraclar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        VerilerlGuncelle()
+        VerileriGuncelle()
     End Sub
-    Sub VerilerlGuncelle()
+    Sub VerileriGuncelle()
         dtSubeler = Sorgula("select * from subeler")
         ' The left join with COUNT(araclar.sube) keeps branches that have no vehicles, listing
         ' them with a count of 0.
@@ -59,7 +59,7 @@ Public Class SubelerdekiAraclar
     Private Sub btnSubedenAracCek_Click(sender As Object, e As EventArgs) Handles btnSubedenAracCek.Click
         Dim secilenArac As Object = lbSubedekiAraclar.SelectedValue
         Sorgula("update araclar set sube = NULL where aracID = " & secilenArac)
-        VerilerlGuncelle()
+        VerileriGuncelle()
     End Sub
 
     Private Sub btnAraciSubeyeEkle_Click(sender As Object, e As EventArgs) Handles btnAraciSubeyeEkle.Click
@@ -67,6 +67,6 @@ Public Class SubelerdekiAraclar
         Dim seciliSube As Object = lbSubeler.SelectedValue
         If seciliArac Is Nothing Or seciliSube Is Nothing Then Exit Sub
         Sorgula("update araclar set sube = " & seciliSube & " where aracID = " & seciliArac)
-        VerilerlGuncelle()
+        VerileriGuncelle()
     End Sub
 End Class

@@ -63,7 +63,7 @@ Public Class Login
     End Sub
 
     Private Sub tbSifre_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles tbSifre.KeyPress, tbKullaniciAdi.KeyPress
-        If Convert.ToInt32(e.KeyChar) = 13 Then
+        If e.KeyChar = ControlChars.Cr Then
             gir()
         End If
     End Sub

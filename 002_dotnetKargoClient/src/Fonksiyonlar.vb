@@ -48,10 +48,9 @@ Module Fonksiyonlar
         If kendisiDahilMi Then
             sonuc.Add(baslangicID)
         End If
-        Dim ID As Integer = Val(baslangicID)
         Dim veriTablosu As DataTable
         Dim ustID
-        veriTablosu = Sorgula("select * from merkezlersubeler where ID=" & ID)
+        veriTablosu = Sorgula("select * from merkezlersubeler where ID=" & baslangicID)
         ' Throws if the ID has no row. A zero parent marks the top and is added before the loop
         ' stops, so the list always ends with 0. For example, branch 7 under centre 3 gives {7, 3,
         ' 0}.

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Public Class _Default
     Inherits System.Web.UI.Page
 
-    Protected Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAra.Click
+    Protected Sub btnAra_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAra.Click
         ' Only numeric input is queried. Otherwise neither control is rebound, and no database
         ' call is made.
         If IsNumeric(tbTakipNo.Text) Then

@@ -75,14 +75,12 @@ Module Fonksiyonlar
         Dim UstIDdizisi As New List(Of Integer)
         Dim dt As DataTable
         Dim unsurID As Object
-        Dim kID As Integer
 
         If kendisiDahilMi Then
             UstIDdizisi.Add(baslangicID)
         End If
 
-        kID = Val(baslangicID)
-        dt = Sorgula("select * from merkezlersubeler where ID=" & kID)
+        dt = Sorgula("select * from merkezlersubeler where ID=" & baslangicID)
         ' The first parent is read before the loop, so a top-level start still yields [start, 0].
         unsurID = dt.Rows(0).Item("ustMerkez")
         UstIDdizisi.Add(Val(unsurID))
@@ -109,7 +107,7 @@ Module Fonksiyonlar
         Dim a As List(Of Integer)
         Dim dt As DataTable
         Dim b As List(Of Integer)
-        Dim gidilecekPartOneVal As Integer
+        Dim gidilecekID As Integer
 
         ' Rotanin genel calisma mantigi 
         ' 0
@@ -118,10 +116,8 @@ Module Fonksiyonlar
         ' Mantiginda Gidilmek istenen yere A dan gidilir orada birlesilip
         ' Yukari gidilip ikisinin ortak cope gidilir , ortak cop bulunur varsa 
 
-        ' **** 1 Asama
         ' Ortak bir parent varmidir ?
         ortakParent = OrtakParentBul(subeA, subeB)
-        ' ***** 2 Asama
         ' Ortak Parent yoksa haliyle A B ye giden rotaya ulasilmalidir.
         ' Giden rota B sube parentlarinin id lerinin ters cevrilmis halidir.
         a = UstIDleriBul(subeA, True)
@@ -131,16 +127,16 @@ Module Fonksiyonlar
         rota.Add(subeA)
         ' a(1) is always A's direct parent, because a was built with the start included. When A
         ' is the common parent, as from a centre to its own branch or from A to A, there is no climb.
-        gidilecekPartOneVal = a(1)
+        gidilecekID = a(1)
         Do While (subeA <> ortakParent)
-            If gidilecekPartOneVal <> ortakParent Then
-                rota.Add(gidilecekPartOneVal)
-                dt = Sorgula("select * from merkezlersubeler where ID = " & gidilecekPartOneVal)
-                gidilecekPartOneVal = dt.Rows(0).Item("ustMerkez")
+            If gidilecekID <> ortakParent Then
+                rota.Add(gidilecekID)
+                dt = Sorgula("select * from merkezlersubeler where ID = " & gidilecekID)
+                gidilecekID = dt.Rows(0).Item("ustMerkez")
 
             Else
 
-                rota.Add(gidilecekPartOneVal)
+                rota.Add(gidilecekID)
                 Exit Do
             End If
 
@@ -159,8 +155,8 @@ Module Fonksiyonlar
 
         ' Reversed so the route descends and ends with B.
         For i = tempList.Count - 1 To 0 Step -1
-            gidilecekPartOneVal = tempList(i)
-            rota.Add(gidilecekPartOneVal)
+            gidilecekID = tempList(i)
+            rota.Add(gidilecekID)
         Next
 
         Return rota

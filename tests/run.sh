@@ -13,6 +13,7 @@ pids=()
 if [ -z "$DISPLAY" ]; then
   Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 & pids+=($!)
   export DISPLAY=:97
+  for _ in $(seq 100); do [ -e /tmp/.X11-unix/X97 ] && break; sleep 0.1; done
 fi
 setsid "$top/001_KargomNeredeWeb/host/serve.sh" >"$here/results/web.log" 2>&1 & web=$!
 trap 'kill -- -$web 2>/dev/null; kill ${pids[@]} 2>/dev/null; pkill -f SqlServer.exe' EXIT
